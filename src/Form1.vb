@@ -1690,10 +1690,11 @@ GoNext:
             Dim searchTextLength As Integer = SearchText.Length
 
             Do
-                ' Find selects the match it returns, which is what makes the SelectionColor
-                ' assignment colour that match. It returns -1 when nothing more is found.
+                ' Find returns the index of the match, or -1 when nothing more is found. Mono's
+                ' Find does not select the match, so it is selected here before it is coloured.
                 findIndex = rchLatini.Find(SearchText, searchStartStart, findOptions)
                 If findIndex > -1 Then
+                    rchLatini.Select(findIndex, searchTextLength)
                     rchLatini.SelectionColor = HighlightColor
                 End If
                 searchStartStart = searchStartStart + searchTextLength
