@@ -1234,7 +1234,7 @@ NextIf2:
         strLatini = strLatini.ToString().ToLower.Trim
         strLatini = strLatini.Replace(" e,", "e,")
         strLatini = strLatini.Replace(" e.", "e.")
-        strLatini = strLatini.Replace(" ye,", "y,")
+        strLatini = strLatini.Replace(" ye,", "ye,")
         strLatini = strLatini.Replace(" ye.", "ye.")
         ' Keeps the "ll" in this word from being read as ڵ.
         strLatini = strLatini.Replace("mîllet", "mîlet")
