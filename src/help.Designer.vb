@@ -33,6 +33,7 @@ Partial Class help
         Me.txtHelp.ReadOnly = True
         Me.txtHelp.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.txtHelp.TabIndex = 0
+        Me.txtHelp.TabStop = False
         Me.txtHelp.Text = "1. Choose the direction: Sorani > Latin or Latin > Sorani." & vbCrLf & _
             "2. Write or paste the text into the upper box." & vbCrLf & _
             "3. Click Convert: the converted text appears in the lower box." & vbCrLf & _
