@@ -1068,11 +1068,11 @@ NextIf2:
     ''' <summary>
     ''' Splits on single spaces and rejoins the non-empty words, each with one space in front, so
     ''' the result starts with a space: "a  b" gives " a b". When no word is left, the result is
-    ''' Nothing.
+    ''' empty.
     ''' </summary>
     Private Function Pack(ByVal str As String) As String
 
-        Dim buffer As String = Nothing
+        Dim buffer As String = ""
         Dim words
         words = Split(str, " ")
         Dim count As Long

@@ -51,4 +51,13 @@ Public Class SoraniToLatinTests
         Assert.Equal(" Min to", SoraniToLatin("من   تۆ"))
     End Sub
 
+    <Fact>
+    Public Sub EmptyInputGivesAnEmptyVisibleOutput()
+        Dim form As Form1 = StartForm1()
+        form.textbox1.Text = ""
+        form.btnSorani2Latini.PerformClick()
+        Assert.Equal("", form.TextBox2.Text)
+        Assert.True(form.TextBox2.Visible)
+    End Sub
+
 End Class
