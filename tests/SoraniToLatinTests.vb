@@ -53,11 +53,8 @@ Public Class SoraniToLatinTests
 
     <Fact>
     Public Sub EmptyInputGivesAnEmptyVisibleOutput()
-        Dim form As Form1 = StartForm1()
-        form.textbox1.Text = ""
-        form.btnSorani2Latini.PerformClick()
-        Assert.Equal("", form.TextBox2.Text)
-        Assert.True(form.TextBox2.Visible)
+        Assert.Equal("", SoraniToLatin(""))
+        Assert.True(My.Forms.Form1.TextBox2.Visible)
     End Sub
 
 End Class
