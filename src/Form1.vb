@@ -565,10 +565,10 @@ RunPass:
 
                                     End If
 
-                                    aCharFromRight = strCopied.Substring(i + 2, 1)
+                                    aCharFromRight = strCopied.Substring(i + 1, 1)
 
                                     ' Same Trim/Boolean test as for line feeds: an e is also
-                                    ' written when the character two places ahead is a line feed.
+                                    ' written when the next character is a line feed.
                                     If Trim(aCharFromRight.Equals(vbLf)) Then
                                         TextBox2.AppendText(SoraniLatiniPits.Item("e"))
                                         bOccured = True

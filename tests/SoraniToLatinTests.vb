@@ -41,6 +41,8 @@ Public Class SoraniToLatinTests
         Assert.Equal(" Min" & vbCrLf & " Witim", SoraniToLatin("من" & vbLf & "وتم"))
         Assert.Equal(" Min" & vbCrLf & " Hello", SoraniToLatin("من" & vbLf & "هه" & ZWNJ & "ڵۆ"))
         Assert.Equal(" Gull" & vbCrLf & " Aw", SoraniToLatin("گوڵ" & vbLf & "ئاو"))
+        Assert.Equal(" Kure." & vbCrLf & " Min", SoraniToLatin("کوره." & vbLf & "من"))
+        Assert.Equal(" Şhr" & vbCrLf & " Min", SoraniToLatin("شهر" & vbLf & "من"))
     End Sub
 
     <Fact>
