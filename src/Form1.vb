@@ -565,8 +565,6 @@ RunPass:
 
                                     End If
 
-                                    aCharFromRight = strCopied.Substring(i + 1, 1)
-
                                     ' Same Trim/Boolean test as for line feeds: an e is also
                                     ' written when the next character is a line feed.
                                     If Trim(aCharFromRight.Equals(vbLf)) Then
