@@ -84,7 +84,7 @@ Public Class Form1
         ' that is scanned, and the loop runs up to strLen inclusive. Positions at or past the end
         ' make Substring throw, and the Catch at the end of the loop body drops them without
         ' output.
-        Dim strLen As Integer = CInt(strCopied.Length.ToString())
+        Dim strLen As Integer = strCopied.Length
         Dim aCharFromRight As String
         Dim Right3 As String
         ' The output box is hidden while it is built up one AppendText at a time, and shown again
@@ -565,9 +565,9 @@ RunPass:
 
                                     End If
 
-                                    ' Same Trim/Boolean test as for line feeds: an e is also
-                                    ' written when the next character is a line feed.
-                                    If Trim(aCharFromRight.Equals(vbLf)) Then
+                                    ' An e is also written when the next character is a line
+                                    ' feed.
+                                    If aCharFromRight.Equals(vbLf) Then
                                         TextBox2.AppendText(SoraniLatiniPits.Item("e"))
                                         bOccured = True
                                     End If
@@ -599,11 +599,9 @@ RunPass:
                             End If
                         End If
 
-                        ' Trim receives the Boolean from Equals and turns it into "True" or
-                        ' "False", and If converts that back, so this only tests for a line feed.
                         ' textbox1 is a RichTextBox, whose Text separates lines with a bare line
                         ' feed.
-                        If Trim(oneCharater.Equals(vbLf)) Then
+                        If oneCharater.Equals(vbLf) Then
                             If bOccured = False Then
                                 Try
                                     ' "bre" is a carriage return, a line feed and a space. The
@@ -1015,7 +1013,7 @@ NextIf2:
             End Try
 
             Try
-                If Trim(oneChar.Equals(vbLf)) Then
+                If oneChar.Equals(vbLf) Then
                     counter += 1
                     oneChar = Mid(biggerTxt, counter, 1)
                     If oneChar.Equals(" ") Then
@@ -1229,7 +1227,7 @@ NextIf2:
         ' All keys in latinSoraniPits are lowercase and Hashtable lookups are case-sensitive, so
         ' capitals must be lowered first.
         Dim strLatini As String = rchLatini.Text.Trim().ToLower()
-        strLatini = strLatini.ToString().ToLower.Trim
+        strLatini = strLatini.ToLower.Trim
         strLatini = strLatini.Replace(" e,", "e,")
         strLatini = strLatini.Replace(" e.", "e.")
         strLatini = strLatini.Replace(" ye,", "ye,")
@@ -1249,7 +1247,7 @@ NextIf2:
         strLatini = strLatini.Replace("(", "( ")
         strLatini = strLatini.Replace(")", " )")
 
-        Dim iLength As Integer = CInt(strLatini.Length.ToString)
+        Dim iLength As Integer = strLatini.Length
         Dim i As Integer
         Dim final As Boolean = False
         rchSorani.Clear()
@@ -1289,7 +1287,7 @@ NextIf2:
 
                 End If
 
-                If Trim(oneCharater.Equals(vbLf)) Then
+                If oneCharater.Equals(vbLf) Then
                     bContinue = False
                     endedWhitNewLine = True
                     rchSorani.AppendText(latinSoraniPits.Item("linebreak"))
