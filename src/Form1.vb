@@ -106,7 +106,6 @@ Public Class Form1
             Try
                 Dim bOccured As Boolean = False
                 Dim oneCharater As String = strCopied.Substring(i, 1)
-                Dim strFisrtCh As String
 
                 Dim Cur As String = strCopied.Substring(i, 1)
                 Dim Left1 As String = Nothing
@@ -985,11 +984,7 @@ NextIf2:
     ''' </summary>
     Private Function capitalizeFisrtChar(ByVal sentence As String) As String
 
-        Dim temp As String
         Dim biggerTxt As String = sentence
-        Dim spaceSign As String = "Char(13)+char(10)"
-        Dim startedFrom As Integer = 1
-        Dim ending As Integer = 0
         Dim oneChar As String
 
         For counter As Integer = 1 To biggerTxt.Length Step 1
@@ -1249,7 +1244,6 @@ NextIf2:
 
         Dim iLength As Integer = strLatini.Length
         Dim i As Integer
-        Dim final As Boolean = False
         rchSorani.Clear()
         Dim endedWhitNewLine As Boolean = False
         constansOccured = False
@@ -1677,7 +1671,6 @@ GoNext:
             Me.SuspendLayout()
 
             Dim searchStartStart As Integer = 0
-            Dim searchEndIndex As Integer
 
             If SearchText Is Nothing Then
                 Exit Sub
