@@ -1931,7 +1931,7 @@ GoNext:
         latinSoraniPits.Add("$", "$")
         latinSoraniPits.Add("~", "~")
         ' rchSorani is a RichTextBox, where a bare line feed breaks the line.
-        latinSoraniPits.Add("linebreak", Chr(10) & " ")
+        latinSoraniPits.Add("linebreak", vbLf & " ")
 
 
     End Sub
@@ -2051,7 +2051,7 @@ GoNext:
         SoraniLatiniPits.Add("غ", "gh")
         SoraniLatiniPits.Add("_ee", "e")
         SoraniLatiniPits.Add(" ", " ")
-        SoraniLatiniPits.Add(Chr(34), Chr(34))
+        SoraniLatiniPits.Add(ControlChars.Quote, ControlChars.Quote)
         SoraniLatiniPits.Add("١", "1")
         SoraniLatiniPits.Add("٢", "2")
         SoraniLatiniPits.Add("٣", "3")
@@ -2179,7 +2179,7 @@ GoNext:
         SoraniLatiniPits.Add("7", "7")
         SoraniLatiniPits.Add("8", "8")
         SoraniLatiniPits.Add("9", "9")
-        SoraniLatiniPits.Add("bre", Chr(13) & Chr(10) & " ")
+        SoraniLatiniPits.Add("bre", vbCrLf & " ")
 
         htOnlyAlphabet.Add("ب", "ب")
         htOnlyAlphabet.Add("ج", "ج")
