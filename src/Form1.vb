@@ -21,14 +21,14 @@ Public Class Form1
         kurdishVowel = New System.Collections.Hashtable()
         errorsTwoVowels = New System.Collections.Hashtable()
         errorsTwoConstants = New System.Collections.Hashtable()
-        _kurdishConstans = New System.Collections.Hashtable
+        _kurdishConstants = New System.Collections.Hashtable
         ' latin2sorani, kurdishConstants and kurdish_Vowels add to tables that are not recreated.
         ' Calling any of them a second time throws ArgumentException on the first repeated key.
         latin2sorani()
         kurdishConstants()
         kurdish_Vowels()
         sorani2latin()
-        constatantsLetter()
+        constantsLetter()
 
     End Sub
 
@@ -42,16 +42,16 @@ Public Class Form1
     Private sorani As System.Collections.Hashtable
     Private errorsTwoVowels As System.Collections.Hashtable
     Private errorsTwoConstants As System.Collections.Hashtable
-    Private constansOccured As Boolean = False
+    Private constantsOccured As Boolean = False
     Private vowelsOccured As Boolean = False
-    Private startin_û As Boolean = False
+    Private starting_û As Boolean = False
     Private bContinue As Boolean = False
 
-    '***variables with initalization of Sorani partial characters
+    '***variables with initialization of Sorani partial characters
 #Region "variables for sorani to latin"
     Private SoraniLatiniPits As System.Collections.Hashtable
     Private kurdishVowel As System.Collections.Hashtable
-    Private _kurdishConstans As System.Collections.Hashtable
+    Private _kurdishConstants As System.Collections.Hashtable
     Private constants As System.Collections.Hashtable
     Private htPunctuation As System.Collections.Hashtable
     Private htOnlyAlphabet As System.Collections.Hashtable
@@ -72,10 +72,10 @@ Public Class Form1
 
     End Sub
 
-#Region "Conversion methods from Sorani to Laini"
-    '***this method convers from sorani to latini and is based on my own partial characters
+#Region "Conversion methods from Sorani to Latini"
+    '***this method converts from sorani to latini and is based on my own partial characters
     Private Sub soraniBoLatini()
-        Dim aCharFromLeeft As String
+        Dim aCharFromLeft As String
         TextBox2.Clear()
         Dim i As Integer
         Dim bCapitalLetters As Boolean = True
@@ -377,13 +377,13 @@ Public Class Form1
 
                         ' A space starts a new word: it is written, then the next two characters
                         ' are checked for word-start spellings. aCharFromRight holds the character
-                        ' after the space, and aCharFromLeeft the one after that.
+                        ' after the space, and aCharFromLeft the one after that.
                         If oneCharater.Equals(" ") Then
                             If bOccured = False Then
                                 TextBox2.AppendText(SoraniLatiniPits.Item(" "))
                                 Try
                                     aCharFromRight = strCopied.Substring(i + 1, 1)
-                                    aCharFromLeeft = strCopied.Substring(i + 2, 1)
+                                    aCharFromLeft = strCopied.Substring(i + 2, 1)
                                 Catch ex As Exception
                                 End Try
 
@@ -399,10 +399,10 @@ Public Class Form1
 
                                 ' A word starting with two consonants gets an i between them, and
                                 ' both are consumed: " کچ" gives " kiç".
-                                If (constants.Contains(aCharFromRight) AndAlso constants.Contains(aCharFromLeeft)) Then
+                                If (constants.Contains(aCharFromRight) AndAlso constants.Contains(aCharFromLeft)) Then
                                     TextBox2.AppendText(SoraniLatiniPits.Item(aCharFromRight))
                                     TextBox2.AppendText(SoraniLatiniPits.Item("i"))
-                                    TextBox2.AppendText(SoraniLatiniPits.Item(aCharFromLeeft))
+                                    TextBox2.AppendText(SoraniLatiniPits.Item(aCharFromLeft))
                                     i = i + 2
                                     bOccured = True
                                 End If
@@ -414,13 +414,13 @@ Public Class Form1
                                     i = i + 1
                                 Else
 
-                                    If constants.Contains(aCharFromRight) AndAlso constants.Contains(aCharFromLeeft) And bOccured = False Then
+                                    If constants.Contains(aCharFromRight) AndAlso constants.Contains(aCharFromLeft) And bOccured = False Then
                                         TextBox2.AppendText(SoraniLatiniPits.Item(aCharFromRight))
                                         TextBox2.AppendText(SoraniLatiniPits.Item("i"))
-                                        TextBox2.AppendText(SoraniLatiniPits.Item(aCharFromLeeft))
+                                        TextBox2.AppendText(SoraniLatiniPits.Item(aCharFromLeft))
                                         i = i + 2
                                     ElseIf aCharFromRight.Equals("و") And bOccured = False Then
-                                        If constants.Contains(aCharFromLeeft) Then
+                                        If constants.Contains(aCharFromLeft) Then
                                             bOccured = True
                                             TextBox2.AppendText(SoraniLatiniPits.Item("_w"))
                                             TextBox2.AppendText(SoraniLatiniPits.Item("i"))
@@ -605,7 +605,7 @@ RunPass:
                                 Try
                                     ' "bre" is a carriage return, a line feed and a space. The
                                     ' plain TextBox2 needs CR LF to break a line, and
-                                    ' capitalizeFisrtChar looks for the trailing space after a
+                                    ' capitalizeFirstChar looks for the trailing space after a
                                     ' line feed before it uppercases the next letter.
                                     TextBox2.AppendText(SoraniLatiniPits.Item("bre"))
 
@@ -616,11 +616,11 @@ RunPass:
                                     End Try
 
                                     Try
-                                        aCharFromLeeft = strCopied.Substring(i + 2, 1)
+                                        aCharFromLeft = strCopied.Substring(i + 2, 1)
                                     Catch ex As Exception
                                     End Try
 
-                                    Right1 = aCharFromLeeft
+                                    Right1 = aCharFromLeft
 
                                     Try
                                         Right2 = strCopied.Substring(i + 3, 1)
@@ -632,7 +632,7 @@ RunPass:
                                     ' At the start of a line, و takes w (plus i before a
                                     ' consonant) and ی takes y, as at the start of a word.
                                     If aCharFromRight.Equals("و") Then
-                                        If constants.Contains(aCharFromLeeft) Then
+                                        If constants.Contains(aCharFromLeft) Then
                                             bOccured = True
                                             TextBox2.AppendText(SoraniLatiniPits.Item("_w"))
                                             TextBox2.AppendText(SoraniLatiniPits.Item("i"))
@@ -648,14 +648,14 @@ RunPass:
                                         TextBox2.AppendText(SoraniLatiniPits.Item("_y"))
                                         i = i + 1
                                         bOccured = True
-                                    ElseIf aCharFromRight.Equals("ه") AndAlso aCharFromLeeft.Equals("ه") AndAlso Right3.Equals(ChrW(8204)) Then
+                                    ElseIf aCharFromRight.Equals("ه") AndAlso aCharFromLeft.Equals("ه") AndAlso Right3.Equals(ChrW(8204)) Then
                                         TextBox2.AppendText(SoraniLatiniPits.Item("_h"))
                                         TextBox2.AppendText(SoraniLatiniPits.Item("e"))
                                         bOccured = True
                                         i = i + 2
-                                    ElseIf aCharFromRight.Equals("ه") AndAlso aCharFromLeeft.Equals("ا") Then
+                                    ElseIf aCharFromRight.Equals("ه") AndAlso aCharFromLeft.Equals("ا") Then
                                         TextBox2.AppendText(SoraniLatiniPits.Item("_h"))
-                                        TextBox2.AppendText(SoraniLatiniPits.Item(aCharFromLeeft))
+                                        TextBox2.AppendText(SoraniLatiniPits.Item(aCharFromLeft))
                                         bOccured = True
                                         i = i + 2
 
@@ -710,11 +710,11 @@ NextIf:
                                     ' is written "biuk", and FindAndReplace's "iu" step reduces
                                     ' that to "buk".
                                     If bOccured = False And Not oneCharater.Equals("و") Then
-                                        If (constants.Contains(aCharFromRight) And constants.Contains(aCharFromLeeft)) Or aCharFromLeeft.Equals("و") Then
+                                        If (constants.Contains(aCharFromRight) And constants.Contains(aCharFromLeft)) Or aCharFromLeft.Equals("و") Then
                                             bOccured = True
                                             TextBox2.AppendText(SoraniLatiniPits.Item(aCharFromRight))
                                             TextBox2.AppendText(SoraniLatiniPits.Item("i"))
-                                            TextBox2.AppendText(SoraniLatiniPits.Item(aCharFromLeeft))
+                                            TextBox2.AppendText(SoraniLatiniPits.Item(aCharFromLeft))
                                             i = i + 2
                                         End If
                                     End If
@@ -733,9 +733,9 @@ NextIf:
                         If oneCharater.Equals("ه") Then
                             If bOccured = False Then
                                 Try
-                                    aCharFromLeeft = strCopied.Substring(i + 1, 1)
-                                    If Not aCharFromLeeft.Equals(" ") Then
-                                        If Not htPunctuation.Contains(aCharFromLeeft) Then
+                                    aCharFromLeft = strCopied.Substring(i + 1, 1)
+                                    If Not aCharFromLeft.Equals(" ") Then
+                                        If Not htPunctuation.Contains(aCharFromLeft) Then
                                             TextBox2.AppendText(SoraniLatiniPits.Item("_h"))
                                             bOccured = True
                                             GoTo NextIfH
@@ -809,14 +809,14 @@ NextIf2:
                 ' without throwing, normally the first character. The output so far is trimmed and
                 ' its first letter uppercased before FindAndReplace runs. That is why
                 ' FindAndReplace carries capitalised variants such as "Eu" and "Iê"; later
-                ' sentence starts are capitalised only afterwards, by capitalizeFisrtChar.
+                ' sentence starts are capitalised only afterwards, by capitalizeFirstChar.
                 If bCapitalLetters Then
                     Try
                         Dim copiedText As String = TextBox2.Text.Trim
-                        Dim Fisrtletter As String = copiedText.Chars(0)
+                        Dim firstLetter As String = copiedText.Chars(0)
                         Dim restPart As String = Mid(copiedText, 2)
                         TextBox2.Clear()
-                        TextBox2.AppendText(Fisrtletter.ToUpper + restPart)
+                        TextBox2.AppendText(firstLetter.ToUpper + restPart)
                     Catch ex As Exception
 
                     End Try
@@ -829,13 +829,13 @@ NextIf2:
         Next i
 
         ' Post-processing order matters. FindAndReplace works on the raw output, and Pack then
-        ' collapses runs of spaces. capitalizeFisrtChar relies on the single space that Pack
+        ' collapses runs of spaces. capitalizeFirstChar relies on the single space that Pack
         ' leaves after ".", "!", "?" and after a line feed.
         Dim s As String
         s = TextBox2.Text.Trim()
         s = FindAndReplace(s)
         s = Pack(s.Trim)
-        TextBox2.Text = capitalizeFisrtChar(s)
+        TextBox2.Text = capitalizeFirstChar(s)
         TextBox2.Visible = True
 
     End Sub
@@ -938,7 +938,7 @@ NextIf2:
     ''' keys) have no effect. Both tables are created here, so this method can run again without
     ''' duplicate-key errors.
     ''' </summary>
-    Private Sub constatantsLetter()
+    Private Sub constantsLetter()
 
         constants = New System.Collections.Hashtable
         htPunctuation = New System.Collections.Hashtable
@@ -982,7 +982,7 @@ NextIf2:
     ''' exactly one space after the mark, which Pack provides; the first letter of the text is
     ''' handled earlier in soraniBoLatini.
     ''' </summary>
-    Private Function capitalizeFisrtChar(ByVal sentence As String) As String
+    Private Function capitalizeFirstChar(ByVal sentence As String) As String
 
         Dim biggerTxt As String = sentence
         Dim oneChar As String
@@ -1102,8 +1102,8 @@ NextIf2:
     ''' </summary>
     Private Sub save()
         Dim FilePath As String
-        Dim StremWritter As StreamWriter
-        Dim FileStrem As FileStream
+        Dim fileWriter As StreamWriter
+        Dim fileStream As FileStream
         Dim listOfLines As String
         Dim j
 
@@ -1113,11 +1113,11 @@ NextIf2:
                 ' File.Create makes or empties the file and is closed at once, because a
                 ' FileStream left open would keep the StreamWriter below from opening the same
                 ' path.
-                FileStrem = File.Create(FilePath)
-                FileStrem.Close()
+                fileStream = File.Create(FilePath)
+                fileStream.Close()
                 ' StreamWriter(path, False) overwrites the file and writes UTF-8 without a
                 ' byte-order mark, which keeps Arabic-script text intact.
-                StremWritter = New StreamWriter(FilePath, False)
+                fileWriter = New StreamWriter(FilePath, False)
                 Dim lines() As String
                 If isSoraniLatini Then
                     lines = TextBox2.Lines
@@ -1128,14 +1128,14 @@ NextIf2:
                 For j = 0 To lines.GetUpperBound(0)
                     listOfLines += lines(j) & vbCrLf
                 Next
-                StremWritter.Write(listOfLines)
-                StremWritter.Write(vbCrLf)
-                StremWritter.Write("´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´")
-                StremWritter.Write(vbCrLf)
-                StremWritter.Write("Please note that this is currently experimental - please report any bugs or suggestions to Elviro at: elviro@bridavo.example")
-                StremWritter.Write(vbCrLf)
-                StremWritter.Write("´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´")
-                StremWritter.Close()
+                fileWriter.Write(listOfLines)
+                fileWriter.Write(vbCrLf)
+                fileWriter.Write("´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´")
+                fileWriter.Write(vbCrLf)
+                fileWriter.Write("Please note that this is currently experimental - please report any bugs or suggestions to Elviro at: elviro@bridavo.example")
+                fileWriter.Write(vbCrLf)
+                fileWriter.Write("´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´´")
+                fileWriter.Close()
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -1245,8 +1245,8 @@ NextIf2:
         Dim iLength As Integer = strLatini.Length
         Dim i As Integer
         rchSorani.Clear()
-        Dim endedWhitNewLine As Boolean = False
-        constansOccured = False
+        Dim endedWithNewLine As Boolean = False
+        constantsOccured = False
 
 
         ' Runs to iLength inclusive, so the final pass reads past the end; its Substring throws
@@ -1283,7 +1283,7 @@ NextIf2:
 
                 If oneCharater.Equals(vbLf) Then
                     bContinue = False
-                    endedWhitNewLine = True
+                    endedWithNewLine = True
                     rchSorani.AppendText(latinSoraniPits.Item("linebreak"))
                     i = i + 1
                     oneCharater = strLatini.Substring(i, 1)
@@ -1309,16 +1309,16 @@ NextIf2:
                 ' one), and "'" becomes ع. i is then moved past what was written and the next
                 ' character is re-read. So "ab" at the start writes ئا here and ب further down in
                 ' the same pass, giving "ئاب".
-                If i.Equals(0) Or endedWhitNewLine Then
+                If i.Equals(0) Or endedWithNewLine Then
                     ' The pair check only records a repeated consonant such as "bb" for the error
                     ' lists; i is returned to where it was.
-                    If _kurdishConstans.Contains(oneCharater) Then
+                    If _kurdishConstants.Contains(oneCharater) Then
                         kurdishVowels = oneCharater
                         i += 1
 
                         Try
                             oneCharater = strLatini.Substring(i, 1)
-                            If _kurdishConstans.Contains(oneCharater) Then
+                            If _kurdishConstants.Contains(oneCharater) Then
                                 checkConstants(kurdishVowels, oneCharater)
                             End If
                         Catch ex As Exception
@@ -1328,7 +1328,7 @@ NextIf2:
                         oneCharater = strLatini.Substring(i, 1)
                     End If
 
-                    endedWhitNewLine = False
+                    endedWithNewLine = False
                     Select Case oneCharater
                         Case "a"
                             rchSorani.AppendText(latinSoraniPits.Item("_a"))
@@ -1390,12 +1390,12 @@ NextIf2:
                 ' instead of ئو.
                 If oneCharater.Equals(" ") AndAlso bContinue AndAlso i <> 0 Then
 
-                    Dim CurentChar As String
-                    Dim NextCharater As String
-                    Dim ThridCharater As String
-                    NextCharater = strLatini.Substring(i + 1, 1)
+                    Dim CurrentChar As String
+                    Dim NextCharacter As String
+                    Dim ThirdCharacter As String
+                    NextCharacter = strLatini.Substring(i + 1, 1)
 
-                    Select Case NextCharater
+                    Select Case NextCharacter
                         Case "a"
                             bContinue = False
                             rchSorani.AppendText(latinSoraniPits.Item(" "))
@@ -1405,7 +1405,7 @@ NextIf2:
                             rchSorani.AppendText(latinSoraniPits.Item(" "))
                             rchSorani.AppendText(latinSoraniPits.Item("_e"))
                         Case "r"
-                            If NextCharater.Equals("r") And bContinue Then
+                            If NextCharacter.Equals("r") And bContinue Then
                                 i += 1
                                 twoDigits = strLatini.Substring(i, 1)
                                 If twoDigits.Equals("r") Then
@@ -1443,10 +1443,10 @@ NextIf2:
                             bContinue = False
                         Case "u"
                             bContinue = False
-                            CurentChar = strLatini.Substring(i, 1)
-                            ThridCharater = strLatini.Substring(i + 2, 1)
+                            CurrentChar = strLatini.Substring(i, 1)
+                            ThirdCharacter = strLatini.Substring(i + 2, 1)
 
-                            If CurentChar.Equals(" ") And ThridCharater.Equals(" ") Then
+                            If CurrentChar.Equals(" ") And ThirdCharacter.Equals(" ") Then
                                 rchSorani.AppendText(latinSoraniPits.Item(" "))
                                 rchSorani.AppendText(latinSoraniPits.Item("u"))
                                 bContinue = False
@@ -1485,12 +1485,12 @@ NextIf2:
                         i -= 1
                     End If
 
-                    If _kurdishConstans.Contains(NextCharater) Then
-                        kurdishVowels = NextCharater
+                    If _kurdishConstants.Contains(NextCharacter) Then
+                        kurdishVowels = NextCharacter
                         i += 1
                         Try
                             oneCharater = strLatini.Substring(i + 1, 1)
-                            If _kurdishConstans.Contains(oneCharater) Then
+                            If _kurdishConstants.Contains(oneCharater) Then
                                 checkConstants(kurdishVowels, oneCharater)
                             End If
                         Catch ex As Exception
@@ -1633,7 +1633,7 @@ GoNext:
     End Function
 
     ''' <summary>
-    ''' Only when no vowel or consonant pair was recorded and startin_û is False is the whole input
+    ''' Only when no vowel or consonant pair was recorded and starting_û is False is the whole input
     ''' recoloured black, which clears marks from an earlier run. Each recorded vowel pair is then
     ''' coloured red.
     ''' </summary>
@@ -1641,8 +1641,8 @@ GoNext:
         Dim result As String
         Try
             If vowelsOccured = False Then
-                If constansOccured = False Then
-                    If startin_û = False Then
+                If constantsOccured = False Then
+                    If starting_û = False Then
                         rchLatini.Focus()
                         rchLatini.Select(0, rchLatini.TextLength)
                         rchLatini.SelectionColor = Color.Black
@@ -1814,26 +1814,26 @@ GoNext:
     ''' </summary>
     Private Sub kurdishConstants()
 
-        _kurdishConstans.Add("b", "b")
-        _kurdishConstans.Add("c", "c")
-        _kurdishConstans.Add("d", "d")
-        _kurdishConstans.Add("f", "f")
-        _kurdishConstans.Add("j", "j")
-        _kurdishConstans.Add("g", "g")
-        _kurdishConstans.Add("k", "k")
-        _kurdishConstans.Add("m", "m")
-        _kurdishConstans.Add("n", "n")
-        _kurdishConstans.Add("p", "p")
-        _kurdishConstans.Add("q", "q")
-        _kurdishConstans.Add("r", "r")
-        _kurdishConstans.Add("s", "s")
-        _kurdishConstans.Add("t", "t")
-        _kurdishConstans.Add("v", "v")
-        _kurdishConstans.Add("w", "w")
-        _kurdishConstans.Add("x", "x")
-        _kurdishConstans.Add("y", "y")
-        _kurdishConstans.Add("z", "z")
-        _kurdishConstans.Add("¤", "¤")
+        _kurdishConstants.Add("b", "b")
+        _kurdishConstants.Add("c", "c")
+        _kurdishConstants.Add("d", "d")
+        _kurdishConstants.Add("f", "f")
+        _kurdishConstants.Add("j", "j")
+        _kurdishConstants.Add("g", "g")
+        _kurdishConstants.Add("k", "k")
+        _kurdishConstants.Add("m", "m")
+        _kurdishConstants.Add("n", "n")
+        _kurdishConstants.Add("p", "p")
+        _kurdishConstants.Add("q", "q")
+        _kurdishConstants.Add("r", "r")
+        _kurdishConstants.Add("s", "s")
+        _kurdishConstants.Add("t", "t")
+        _kurdishConstants.Add("v", "v")
+        _kurdishConstants.Add("w", "w")
+        _kurdishConstants.Add("x", "x")
+        _kurdishConstants.Add("y", "y")
+        _kurdishConstants.Add("z", "z")
+        _kurdishConstants.Add("¤", "¤")
 
     End Sub
     ''' <summary>
@@ -1956,9 +1956,9 @@ GoNext:
     ''' Each distinct pair is stored once; the Contains test keeps Hashtable.Add from throwing on a
     ''' pair seen before. vowelsOccured stays True until the next conversion click resets it.
     ''' </summary>
-    Private Sub checkVowels(ByRef firtsOne As String, ByRef secondOne As String)
+    Private Sub checkVowels(ByRef firstOne As String, ByRef secondOne As String)
 
-        Dim twoVowels As String = firtsOne & secondOne
+        Dim twoVowels As String = firstOne & secondOne
 
         If Not errorsTwoVowels.Contains(twoVowels) Then
             errorsTwoVowels.Add(twoVowels, twoVowels)
@@ -1969,11 +1969,11 @@ GoNext:
     ''' <summary>
     ''' Only a repeated letter such as "bb" is recorded; a pair of different consonants is not.
     ''' </summary>
-    Private Sub checkConstants(ByRef firtsOne As String, ByRef secondOne As String)
-        Dim twoVowels As String = firtsOne & secondOne
-        If firtsOne.Equals(secondOne) Then
+    Private Sub checkConstants(ByRef firstOne As String, ByRef secondOne As String)
+        Dim twoVowels As String = firstOne & secondOne
+        If firstOne.Equals(secondOne) Then
             errorsTwoConstants.Add(twoVowels, twoVowels)
-            constansOccured = True
+            constantsOccured = True
         End If
     End Sub
 
@@ -2320,9 +2320,9 @@ GoNext:
         If rdoLatiniSorani.Checked Then
             ' The error tables and flags are cleared before each Latin-to-Sorani run, so the red
             ' marks reflect only the current text. isSoraniLatini tells save which box to write.
-            constansOccured = False
+            constantsOccured = False
             vowelsOccured = False
-            startin_û = False
+            starting_û = False
             errorsTwoVowels.Clear()
             errorsTwoConstants.Clear()
             Call startConversion()
@@ -2339,7 +2339,7 @@ GoNext:
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        Save()
+        save()
     End Sub
 
     Private Sub rdoSoraniLatini_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoSoraniLatini.CheckedChanged
