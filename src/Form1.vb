@@ -1258,20 +1258,20 @@ NextIf2:
             bContinue = True
             Try
                 Dim oneCharater As String = strLatini.Substring(i, 1)
-                Dim kurdishVowels As String
-                Dim twoDigits As String
+                Dim firstOfPair As String
+                Dim nextLetter As String
 
                 ' This only records a vowel pair for the red marking. Nothing is written and i is
                 ' put back, so the first vowel is converted as usual below; "dua" records "ua". A
                 ' lookahead past the end is caught and ignored.
                 If kurdishVowel.Contains(oneCharater) Then
-                    kurdishVowels = oneCharater
+                    firstOfPair = oneCharater
 
                     i += 1
                     Try
                         oneCharater = strLatini.Substring(i, 1)
                         If kurdishVowel.Contains(oneCharater) Then
-                            checkVowels(kurdishVowels, oneCharater)
+                            checkVowels(firstOfPair, oneCharater)
                         End If
                     Catch ex As Exception
                     End Try
@@ -1289,12 +1289,12 @@ NextIf2:
                     oneCharater = strLatini.Substring(i, 1)
 
                     If kurdishVowel.Contains(oneCharater) Then
-                        kurdishVowels = oneCharater
+                        firstOfPair = oneCharater
                         i += 1
                         Try
                             oneCharater = strLatini.Substring(i, 1)
                             If kurdishVowel.Contains(oneCharater) Then
-                                checkVowels(kurdishVowels, oneCharater)
+                                checkVowels(firstOfPair, oneCharater)
                             End If
                         Catch ex As Exception
                         End Try
@@ -1313,13 +1313,13 @@ NextIf2:
                     ' The pair check only records a repeated consonant such as "bb" for the error
                     ' lists; i is returned to where it was.
                     If _kurdishConstants.Contains(oneCharater) Then
-                        kurdishVowels = oneCharater
+                        firstOfPair = oneCharater
                         i += 1
 
                         Try
                             oneCharater = strLatini.Substring(i, 1)
                             If _kurdishConstants.Contains(oneCharater) Then
-                                checkConstants(kurdishVowels, oneCharater)
+                                checkConstants(firstOfPair, oneCharater)
                             End If
                         Catch ex As Exception
                         End Try
@@ -1365,8 +1365,8 @@ NextIf2:
                         Case "r"
                             If oneCharater.Equals("r") Then
                                 i += 1
-                                twoDigits = strLatini.Substring(i, 1)
-                                If twoDigits.Equals("r") Then
+                                nextLetter = strLatini.Substring(i, 1)
+                                If nextLetter.Equals("r") Then
                                     bContinue = False
                                     i += 1
                                     rchSorani.AppendText(latinSoraniPits.Item("_r"))
@@ -1407,8 +1407,8 @@ NextIf2:
                         Case "r"
                             If NextCharacter.Equals("r") And bContinue Then
                                 i += 1
-                                twoDigits = strLatini.Substring(i, 1)
-                                If twoDigits.Equals("r") Then
+                                nextLetter = strLatini.Substring(i, 1)
+                                If nextLetter.Equals("r") Then
                                     bContinue = False
                                     rchSorani.AppendText(latinSoraniPits.Item(" "))
                                     rchSorani.AppendText(latinSoraniPits.Item("_r"))
@@ -1473,12 +1473,12 @@ NextIf2:
                     oneCharater = strLatini.Substring(i, 1)
 
                     If kurdishVowel.Contains(oneCharater) Then
-                        kurdishVowels = oneCharater
+                        firstOfPair = oneCharater
                         i += 1
                         Try
                             oneCharater = strLatini.Substring(i, 1)
                             If kurdishVowel.Contains(oneCharater) Then
-                                checkVowels(kurdishVowels, oneCharater)
+                                checkVowels(firstOfPair, oneCharater)
                             End If
                         Catch ex As Exception
                         End Try
@@ -1486,12 +1486,12 @@ NextIf2:
                     End If
 
                     If _kurdishConstants.Contains(NextCharacter) Then
-                        kurdishVowels = NextCharacter
+                        firstOfPair = NextCharacter
                         i += 1
                         Try
                             oneCharater = strLatini.Substring(i + 1, 1)
                             If _kurdishConstants.Contains(oneCharater) Then
-                                checkConstants(kurdishVowels, oneCharater)
+                                checkConstants(firstOfPair, oneCharater)
                             End If
                         Catch ex As Exception
                         End Try
@@ -1700,9 +1700,9 @@ GoNext:
     ''' stepped back one, the same pairing the space rules in startConversion use so that a later i
     ''' += 1 leaves i on the space.
     ''' </summary>
-    Private Function _starting_point(ByRef kurdishVowels As String, ByRef i As Integer) As Integer
+    Private Function _starting_point(ByRef onePit As String, ByRef i As Integer) As Integer
         Try
-            Select Case kurdishVowels
+            Select Case onePit
                 Case "a"
                     bContinue = False
                     rchSorani.AppendText(latinSoraniPits.Item(" "))
@@ -1970,9 +1970,9 @@ GoNext:
     ''' Only a repeated letter such as "bb" is recorded; a pair of different consonants is not.
     ''' </summary>
     Private Sub checkConstants(ByRef firstOne As String, ByRef secondOne As String)
-        Dim twoVowels As String = firstOne & secondOne
+        Dim twoConstants As String = firstOne & secondOne
         If firstOne.Equals(secondOne) Then
-            errorsTwoConstants.Add(twoVowels, twoVowels)
+            errorsTwoConstants.Add(twoConstants, twoConstants)
             constantsOccured = True
         End If
     End Sub
