@@ -1,4 +1,4 @@
-Public Class JobTests
+Public Class Form1Tests
 
     <Fact>
     Public Sub StartOpensSoraniToLatinMode()
