@@ -9,10 +9,8 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ConvertSoraniToLatin()
-        Dim form As Form1 = StartForm1()
-        form.textbox1.Text = "من کچم"
-        form.btnSorani2Latini.PerformClick()
-        Assert.Equal(" Min kiçim", form.TextBox2.Text)
+        Assert.Equal(" Min kiçim", SoraniToLatin("من کچم"))
+        Dim form As Form1 = My.Forms.Form1
         Assert.True(form.btnSave.Visible)
         Assert.False(form.btnSorani2Latini.Visible)
     End Sub
@@ -37,9 +35,8 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub EditingTheInputShowsConvertAndHidesSave()
-        Dim form As Form1 = StartForm1()
-        form.textbox1.Text = "من"
-        form.btnSorani2Latini.PerformClick()
+        SoraniToLatin("من")
+        Dim form As Form1 = My.Forms.Form1
         Raise(form.textbox1, "OnKeyPress", New KeyPressEventArgs("a"c))
         Assert.True(form.btnSorani2Latini.Visible)
         Assert.False(form.btnSave.Visible)
@@ -52,9 +49,8 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub SaveWritesTheConvertedTextAndTheNote()
-        Dim form As Form1 = StartForm1()
-        form.textbox1.Text = "من" & vbLf & "یار"
-        form.btnSorani2Latini.PerformClick()
+        SoraniToLatin("من" & vbLf & "یار")
+        Dim form As Form1 = My.Forms.Form1
         Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
         form.SaveFileDialog1.FileName = path
         AcceptDialogs(1)
@@ -67,9 +63,8 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub SaveToADeniedPathShowsTheError()
-        Dim form As Form1 = StartForm1()
-        form.textbox1.Text = "من"
-        form.btnSorani2Latini.PerformClick()
+        SoraniToLatin("من")
+        Dim form As Form1 = My.Forms.Form1
         form.SaveFileDialog1.FileName = "/proc/" & Guid.NewGuid().ToString() & ".txt"
         Dim accepted As List(Of String) = AcceptDialogs(2)
         form.btnSave.PerformClick()
